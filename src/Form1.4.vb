@@ -25,10 +25,6 @@ Partial Public Class Form1
     End Structure
 
 
-    Public Declare Function ProcessIdleTasks Lib "advapi32.dll" () As Integer
-
-    Public Declare Function IsUserAnAdmin Lib "shell32" () As Boolean
-
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
             ' Each tool launch blocks the UI thread until the tool exits. The catch fires only

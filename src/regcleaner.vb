@@ -1,0 +1,4 @@
+Public Module regcleaner
+	Public Sub analReg()
+	End Sub
+End Module
