@@ -57,6 +57,6 @@ $(str Cache "$win\\Local Settings\\Temporary Internet Files")
 export windir="$C\\WINDOWS" APPDATA="$win\\Application Data" ProgramFiles="$C\\Program Files" \
   HOMEDRIVE="$C" HOMEPATH="\\Documents and Settings\\$user" \
   ALLUSERSPROFILE="$C\\Documents and Settings\\All Users" TEMP="$win\\Local Settings\\Temp" \
-  SystemDrive="$C" USERNAME="$user" MONO_IOMAP=all SSC_TOOLS_LOG="$root/tools.log" \
+  SystemDrive="$C" SystemRoot="$C\\WINDOWS" USERNAME="$user" MONO_IOMAP=all SSC_TOOLS_LOG="$root/tools.log" \
   LD_LIBRARY_PATH="$root/lib${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}" PATH="$root/bin:$PATH"
 exec "$@"

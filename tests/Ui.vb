@@ -48,19 +48,24 @@ Friend Module Ui
         Dim failure As Exception = Nothing
         OnUi(Sub()
                  Messages.Clear()
-                 Dim started As Boolean = False
+                 ' Mono does not fire a timer again while its own tick runs, so the boxes that
+                 ' body brings up are answered by a second timer.
+                 Dim answering As New Timer With {.Interval = 50}
+                 AddHandler answering.Tick, Sub()
+                                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                                    If f.GetType().Name = "MessageBoxForm" Then
+                                                        Answer(f)
+                                                    ElseIf f.Modal AndAlso DialogHandler IsNot Nothing Then
+                                                        DialogHandler(f)
+                                                    End If
+                                                Next
+                                            End Sub
                  Dim t As New Timer With {.Interval = 50}
                  AddHandler t.Tick, Sub()
-                                        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                            If f.GetType().Name = "MessageBoxForm" Then
-                                                Answer(f)
-                                            ElseIf f.Modal AndAlso DialogHandler IsNot Nothing Then
-                                                DialogHandler(f)
-                                            End If
-                                        Next
                                         Dim main As Form1 = Application.OpenForms.OfType(Of Form1)().FirstOrDefault()
-                                        If Not started AndAlso main IsNot Nothing AndAlso main.Visible Then
-                                            started = True
+                                        ' Form1_Load fills devicenames after its last message box, so the load is over.
+                                        If main IsNot Nothing AndAlso main.devicenames IsNot Nothing Then
+                                            t.Stop()
                                             Try
                                                 body(main)
                                             Catch ex As Exception
@@ -69,11 +74,13 @@ Friend Module Ui
                                             main.Close()
                                         End If
                                     End Sub
+                 answering.Start()
                  t.Start()
                  Try
                      Global.talsavik.My.MyApplication.Main(New String() {})
                  Finally
                      t.Dispose()
+                     answering.Dispose()
                      Answers.Clear()
                      DialogHandler = Nothing
                  End Try

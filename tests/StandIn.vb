@@ -1,0 +1,17 @@
+''' <summary>Files and folders of the stand-in drive C: that tests/run.sh starts the tests in.</summary>
+Friend Module StandIn
+    Friend ReadOnly Drive As String = Environment.GetEnvironmentVariable("HOMEDRIVE")
+
+    ''' <summary>The Windows-style path of a file or folder under the stand-in drive.</summary>
+    Friend Function PathOf(ByVal relative As String) As String
+        Return Drive & "\" & relative
+    End Function
+
+    ''' <summary>Creates a file of the given size (and its folders) and returns its path.</summary>
+    Friend Function MakeFile(ByVal relative As String, Optional ByVal size As Integer = 1024) As String
+        Dim file As String = PathOf(relative)
+        Directory.CreateDirectory(Path.GetDirectoryName(file.Replace("\", "/")))
+        IO.File.WriteAllBytes(file, New Byte(size - 1) {})
+        Return file
+    End Function
+End Module
