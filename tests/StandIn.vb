@@ -15,3 +15,16 @@ Friend Module StandIn
         Return file
     End Function
 End Module
+
+''' <summary>The lines the tool stand-ins of stubs/tool.sh (and ProcessIdleTasks) wrote; cleared by Clear.</summary>
+Friend Module ToolsLog
+    Private ReadOnly file As String = Environment.GetEnvironmentVariable("SSC_TOOLS_LOG")
+
+    Friend Sub Clear()
+        IO.File.WriteAllText(file, "")
+    End Sub
+
+    Friend Function Lines() As String()
+        Return IO.File.ReadAllLines(file)
+    End Function
+End Module
