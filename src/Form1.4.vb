@@ -232,6 +232,7 @@ Partial Public Class Form1
         My.Settings.id = False
         My.Settings.ieu = False
         My.Settings.logf = False
+        readsettings()
     End Sub
 
     Private Sub AdvancedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdvancedToolStripMenuItem.Click
@@ -265,6 +266,7 @@ Partial Public Class Form1
         My.Settings.id = True
         My.Settings.ieu = True
         My.Settings.logf = True
+        readsettings()
     End Sub
 
     Private Sub AggressiveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AggressiveToolStripMenuItem.Click
@@ -300,6 +302,7 @@ Partial Public Class Form1
         My.Settings.id = True
         My.Settings.ieu = True
         My.Settings.logf = True
+        readsettings()
     End Sub
 
     Private Sub AllSAFEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AllSAFEToolStripMenuItem.Click
@@ -333,6 +336,7 @@ Partial Public Class Form1
         My.Settings.id = True
         My.Settings.ieu = True
         My.Settings.logf = True
+        readsettings()
     End Sub
 
     Private Sub NoneSelectedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NoneSelectedToolStripMenuItem.Click
@@ -366,6 +370,17 @@ Partial Public Class Form1
         My.Settings.id = False
         My.Settings.ieu = False
         My.Settings.logf = False
+        readsettings()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's data bindings do not follow My.Settings' PropertyChanged, so the check boxes read a
+    ''' preset's values back from My.Settings.
+    ''' </summary>
+    Private Sub readsettings()
+        For Each settingbinding As Binding In BindingContext(My.Settings).Bindings
+            settingbinding.ReadValue()
+        Next
     End Sub
 
     Private Sub checkrasphonestatus()

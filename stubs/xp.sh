@@ -15,7 +15,9 @@ mkdir -p "$C/WINDOWS/Temp" "$C/WINDOWS/Prefetch" "$C/WINDOWS/Installer" "$C/WIND
   "$profile/Local Settings/History" "$profile/Local Settings/Temporary Internet Files" \
   "$profile/Recent" "$profile/Cookies" "$C/Documents and Settings/All Users/Application Data" \
   "$C/Program Files" "$C/RECYCLER" "$root/bin" "$root/lib"
-# Windows' file names ignore case; the code spells these folders both ways.
+# Windows' file names ignore case; the code spells these folders two ways. (A search of all of
+# windir sees their files twice; two real folders would not do: MONO_IOMAP may create a new file
+# in either.)
 [ -e "$C/WINDOWS/PREFETCH" ] || ln -s Prefetch "$C/WINDOWS/PREFETCH"
 [ -e "$C/WINDOWS/system32" ] || ln -s System32 "$C/WINDOWS/system32"
 [ -e "$C/Documents and settings" ] || ln -s "Documents and Settings" "$C/Documents and settings"

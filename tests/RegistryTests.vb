@@ -2,8 +2,8 @@ Public Class RegistryTests
     Private Const Cv As String = "SOFTWARE\Microsoft\Windows\CurrentVersion"
     Private Const Lm As String = "HKEY_LOCAL_MACHINE\"
     Private Const Cr As String = "HKEY_CLASSES_ROOT\"
-    Private ReadOnly good As String = MakeFile("WINDOWS\System32\good.dll")
-    Private ReadOnly gone As String = PathOf("WINDOWS\System32\gone.dll")
+    Private ReadOnly good As String = MakeFile("WINDOWS\system32\good.dll")
+    Private ReadOnly gone As String = PathOf("WINDOWS\system32\gone.dll")
     Private ReadOnly folder As String = PathOf("WINDOWS")
 
     ''' <summary>Seeds a valid and a broken entry of each category; returns the broken ones by category check box.</summary>
@@ -13,9 +13,9 @@ Public Class RegistryTests
         lmk.CreateSubKey(Cv & "\App Paths\good.exe").SetValue("", good)
         lmk.CreateSubKey(Cv & "\App Paths\gone.exe").SetValue("", """" & gone & """")
         lmk.CreateSubKey("SYSTEM\CurrentControlSet\Services\goodsvc").SetValue("ImagePath", "system32\good.dll -k netsvcs")
-        lmk.CreateSubKey("SYSTEM\CurrentControlSet\Services\gonesvc").SetValue("ImagePath", "%SystemRoot%\System32\gone.dll /s")
+        lmk.CreateSubKey("SYSTEM\CurrentControlSet\Services\gonesvc").SetValue("ImagePath", "%SystemRoot%\system32\gone.dll /s")
         lmk.CreateSubKey("SYSTEM\CurrentControlSet\Services\nopath").SetValue("Start", 3)
-        With lmk.CreateSubKey("SOFTWARE\Microsoft\Windows\Help") : .SetValue("good.dll", folder & "\System32\") : .SetValue("gone.hlp", folder) : End With
+        With lmk.CreateSubKey("SOFTWARE\Microsoft\Windows\Help") : .SetValue("good.dll", folder & "\system32\") : .SetValue("gone.hlp", folder) : End With
         With lmk.CreateSubKey(Cv & "\Installer\Folders") : .SetValue(folder & "\", "") : .SetValue(folder & "\Gone\", "") : End With
         lmk.CreateSubKey(Cv & "\Uninstall\good").SetValue("InstallLocation", folder)
         lmk.CreateSubKey(Cv & "\Uninstall\gone").SetValue("InstallLocation", folder & "\Gone")

@@ -7,9 +7,12 @@ Friend Module StandIn
         Return Drive & "\" & relative
     End Function
 
-    ''' <summary>Creates a file of the given size (and its folders) and returns its path.</summary>
+    ''' <summary>Creates a file of the given size (and its folders) under the stand-in drive and returns its path.</summary>
     Friend Function MakeFile(ByVal relative As String, Optional ByVal size As Integer = 1024) As String
-        Dim file As String = PathOf(relative)
+        Return MakeFileAt(PathOf(relative), size)
+    End Function
+
+    Friend Function MakeFileAt(ByVal file As String, Optional ByVal size As Integer = 1024) As String
         Directory.CreateDirectory(Path.GetDirectoryName(file.Replace("\", "/")))
         IO.File.WriteAllBytes(file, New Byte(size - 1) {})
         Return file

@@ -46,14 +46,14 @@ Public Class ToolTests
     <Fact>
     Public Sub WmiResetRestartsServiceDeletesRepositoryAndResetsSecurityCenter()
         ToolsLog.Clear()
-        MakeFile("WINDOWS\System32\wbem\Repository\FS\OBJECTS.DATA")
+        MakeFile("WINDOWS\system32\wbem\Repository\FS\OBJECTS.DATA")
         Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Security Center").SetValue("FirewallOverride", 1)
         RunProgram(Sub(f)
                        f.SSCTabs.SelectedTab = f.TabPage2
                        f.Button7.PerformClick()
                    End Sub)
         Assert.Equal({"net stop winmgmt", "net start winmgmt"}, ToolsLog.Lines())
-        Assert.False(Directory.Exists(PathOf("WINDOWS\System32\wbem\Repository")))
+        Assert.False(Directory.Exists(PathOf("WINDOWS\system32\wbem\Repository")))
         Dim center = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Security Center")
         For Each name In {"AntiVirusDisableNotify", "FirewallDisableNotify", "UpdatesDisableNotify", "AntiVirusOverride", "FirewallOverride"}
             Assert.Equal(0, center.GetValue(name))
