@@ -17,6 +17,7 @@ Public Class CleaningTests
             MakeFileAt(windir & "\setupapi.log"), MakeFileAt(windir & "\Debug\netsetuplog.txt"), MakeFileAt(windir & "\security\logs\x.log")}
         IO.File.SetLastWriteTime(windir & "\Prefetch\OLD.pf", Now.AddDays(-5))
         MakeFileAt(windir & "\Prefetch\NEW.pf")
+        MakeFileAt(windir & "\Prefetch\Layout.ini")
         ' Installer data that a product still names stays; the paths are written as Mono lists them.
         MakeFileAt(windir & "\Installer\{aaa}\icon.ico")
         Registry.ClassesRoot.CreateSubKey("Installer\Products\px").SetValue("ProductIcon", Path.Combine(windir & "\Installer", "{aaa}") & "\icon.ico")

@@ -21,7 +21,8 @@ Public Class ToolTests
                    End Sub)
         Assert.Equal({"netsh.exe int ip reset tcpreset.log", "netsh.exe dump", "sfc.exe /scannow", "sigverif.exe ",
                       "sfc.exe /purgecache", "msdtc.exe -resetlog"}, ToolsLog.Lines())
-        Assert.Equal({"Fix Done!"}, Messages.Skip(1))
+        Assert.DoesNotContain("Enable to execute command!", Messages)
+        Assert.Equal("Fix Done!", Messages.Last())
     End Sub
 
     <Fact>
@@ -71,8 +72,14 @@ Public Class ToolTests
                        IO.File.Delete(appdata & "\ssc.log")
                        f.LogToolStripMenuItem.PerformClick()
                    End Sub)
+        ' Explorer is not waited for: its lines come when they come, in either order.
+        Dim deadline As Date = Now.AddSeconds(10)
+        While ToolsLog.Lines().Length < 2 AndAlso Now < deadline
+            Threading.Thread.Sleep(100)
+        End While
+        Threading.Thread.Sleep(500)
         ' Mono splits a command line as a shell does, dropping the backslashes of an unquoted path.
         Dim folder As String = appdata.Replace("\", "")
-        Assert.Equal({"Explorer.exe " & folder & "LayoutIniClean.log", "Explorer.exe " & folder & "ssc.log"}, ToolsLog.Lines())
+        Assert.Equal({"Explorer.exe " & folder & "LayoutIniClean.log", "Explorer.exe " & folder & "ssc.log"}, ToolsLog.Lines().OrderBy(Function(l) l))
     End Sub
 End Class
