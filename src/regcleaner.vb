@@ -26,13 +26,13 @@ Public Module regcleaner
 
 		If Form1.apppathCheckBox.Checked Then
 			showStep("Application paths")
-			checkSubKeys(Registry.LocalMachine, CurrentVersion & "\App Paths", "")
+			checkSubKeys(Registry.LocalMachine, CurrentVersion & "\App Paths", "", True)
 		End If
 		Form1.ProgressBar1.Increment(1)
 
 		If Form1.servicesCheckBox.Checked Then
 			showStep("Services and drivers")
-			checkSubKeys(Registry.LocalMachine, "SYSTEM\CurrentControlSet\Services", "ImagePath")
+			checkSubKeys(Registry.LocalMachine, "SYSTEM\CurrentControlSet\Services", "ImagePath", True)
 		End If
 		Form1.ProgressBar1.Increment(1)
 
@@ -59,7 +59,7 @@ Public Module regcleaner
 
 		If Form1.uninstCheckBox.Checked Then
 			showStep("Uninstall entries")
-			checkSubKeys(Registry.LocalMachine, CurrentVersion & "\Uninstall", "InstallLocation")
+			checkSubKeys(Registry.LocalMachine, CurrentVersion & "\Uninstall", "InstallLocation", False)
 		End If
 		Form1.ProgressBar1.Increment(1)
 
@@ -97,7 +97,7 @@ Public Module regcleaner
 
 		If Form1.regreinstCheckBox.Checked Then
 			showStep("Reinstall entries")
-			checkSubKeys(Registry.LocalMachine, CurrentVersion & "\Reinstall", "ReinstallString")
+			checkSubKeys(Registry.LocalMachine, CurrentVersion & "\Reinstall", "ReinstallString", False)
 		End If
 		Form1.ProgressBar1.Increment(1)
 
@@ -186,16 +186,20 @@ Public Module regcleaner
 	End Sub
 
 	''' <summary>
-	''' Each subkey whose value valuename (a program or folder, quoted or with arguments) is set and
-	''' missing is found, and goes as a whole.
+	''' Each subkey whose value valuename (a program, or else a folder) is set and missing is found,
+	''' and goes as a whole.
 	''' </summary>
-	Private Sub checkSubKeys(ByVal root As RegistryKey, ByVal keyname As String, ByVal valuename As String)
+	Private Sub checkSubKeys(ByVal root As RegistryKey, ByVal keyname As String, ByVal valuename As String, ByVal program As Boolean)
 
 		Dim key As RegistryKey = root.OpenSubKey(keyname, Form1.fixreg)
 		If key Is Nothing Then Exit Sub
 		For Each name As String In key.GetSubKeyNames()
-			Dim path As String = toPath(key.OpenSubKey(name).GetValue(valuename) & "")
-			If path IsNot Nothing AndAlso Not present(path) Then
+			Dim path As String = Environment.ExpandEnvironmentVariables(key.OpenSubKey(name).GetValue(valuename) & "").Trim()
+			If program Then
+				path = programFile(path)
+			End If
+			path = path.Trim(""""c)
+			If path <> "" AndAlso Not present(path) Then
 				found(key, name, True)
 			End If
 		Next
@@ -203,24 +207,22 @@ Public Module regcleaner
 	End Sub
 
 	''' <summary>
-	''' The file a command names, without quotes and arguments and with environment variables
-	''' expanded; \SystemRoot\ and a relative path are taken under windir. Nothing when empty.
-	''' For example, "system32\svchost.exe -k netsvcs" gives windir &amp; "\system32\svchost.exe".
+	''' The file a command line names, without quotes and arguments; \SystemRoot\ and a relative path
+	''' are taken under windir. For example, "system32\svchost.exe -k netsvcs" gives
+	''' windir &amp; "\system32\svchost.exe".
 	''' </summary>
-	Private Function toPath(ByVal command As String) As String
+	Private Function programFile(ByVal command As String) As String
 
-		Dim path As String = Environment.ExpandEnvironmentVariables(command).Trim()
-		If path = "" Then Return Nothing
-		Dim file As Match = Regex.Match(path, "^""?([^""]*?\.\w+)(""|\s|$)")
+		Dim path As String = command
+		Dim file As Match = Regex.Match(command, "^""?([^""]*?\.\w+)(""|\s|$)")
 		If file.Success Then
 			path = file.Groups(1).Value
 		End If
-		path = path.Trim(""""c)
 		If path.StartsWith("\??\") Then
 			path = path.Substring(4)
 		ElseIf path.StartsWith("\SystemRoot\", StringComparison.OrdinalIgnoreCase) Then
 			path = Form1.windir & path.Substring("\SystemRoot".Length)
-		ElseIf Not (path.StartsWith("\") OrElse path.StartsWith("/") OrElse path.Contains(":")) Then
+		ElseIf path <> "" AndAlso Not (path.StartsWith("\") OrElse path.StartsWith("/") OrElse path.StartsWith("""") OrElse path.Contains(":")) Then
 			path = Form1.windir & "\" & path
 		End If
 		Return path

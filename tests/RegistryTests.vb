@@ -20,6 +20,9 @@ Public Class RegistryTests
         lmk.CreateSubKey(Cv & "\Uninstall\good").SetValue("InstallLocation", folder)
         lmk.CreateSubKey(Cv & "\Uninstall\gone").SetValue("InstallLocation", folder & "\Gone")
         lmk.CreateSubKey(Cv & "\Uninstall\nolocation").SetValue("DisplayName", "x")
+        ' A folder is taken whole, even where it looks like a program with arguments.
+        Directory.CreateDirectory(PathOf("Program Files\My.App Suite").Replace("\", "/"))
+        lmk.CreateSubKey(Cv & "\Uninstall\dotted").SetValue("InstallLocation", PathOf("Program Files\My.App Suite"))
         lmk.CreateSubKey(Cv & "\App Management\ARPCache\good").SetValue("SlowInfoCache", 1)
         lmk.CreateSubKey(Cv & "\App Management\ARPCache\orphan").SetValue("SlowInfoCache", 1)
         With crk.CreateSubKey("Installer\Products\p1\SourceList\Net") : .SetValue("1", folder & "\") : .SetValue("2", folder & "\Gone\") : End With
