@@ -81,15 +81,7 @@ Public Module regcleaner
 			Dim products As RegistryKey = Registry.ClassesRoot.OpenSubKey("Installer\Products")
 			If products IsNot Nothing Then
 				For Each product As String In products.GetSubKeyNames()
-					Dim net As RegistryKey = products.OpenSubKey(product & "\SourceList\Net", Form1.fixreg)
-					If net IsNot Nothing Then
-						For Each name As String In net.GetValueNames()
-							Dim source As String = net.GetValue(name) & ""
-							If source <> "" AndAlso Not present(Environment.ExpandEnvironmentVariables(source)) Then
-								found(net, name, False)
-							End If
-						Next
-					End If
+					checkPathData(products.OpenSubKey(product & "\SourceList\Net", Form1.fixreg))
 				Next
 			End If
 		End If
@@ -145,15 +137,7 @@ Public Module regcleaner
 
 		If Form1.cplcheckBox.Checked Then
 			showStep("Control panel applets")
-			Dim cpls As RegistryKey = Registry.LocalMachine.OpenSubKey(CurrentVersion & "\Control Panel\Cpls", Form1.fixreg)
-			If cpls IsNot Nothing Then
-				For Each name As String In cpls.GetValueNames()
-					Dim cpl As String = Environment.ExpandEnvironmentVariables(cpls.GetValue(name) & "")
-					If cpl <> "" AndAlso Not present(cpl) Then
-						found(cpls, name, False)
-					End If
-				Next
-			End If
+			checkPathData(Registry.LocalMachine.OpenSubKey(CurrentVersion & "\Control Panel\Cpls", Form1.fixreg))
 		End If
 		Form1.ProgressBar1.Increment(1)
 
@@ -179,6 +163,22 @@ Public Module regcleaner
 		If key Is Nothing Then Exit Sub
 		For Each name As String In key.GetValueNames()
 			If name.Contains("\") AndAlso Not name.StartsWith("@") AndAlso Not present(name) Then
+				found(key, name, False)
+			End If
+		Next
+
+	End Sub
+
+	''' <summary>
+	''' Values whose data is a path (environment variables expanded): those whose file or folder is
+	''' missing are found. A key that does not exist is skipped.
+	''' </summary>
+	Private Sub checkPathData(ByVal key As RegistryKey)
+
+		If key Is Nothing Then Exit Sub
+		For Each name As String In key.GetValueNames()
+			Dim path As String = Environment.ExpandEnvironmentVariables(key.GetValue(name) & "")
+			If path <> "" AndAlso Not present(path) Then
 				found(key, name, False)
 			End If
 		Next
