@@ -111,10 +111,9 @@ Partial Public Class Form1
 	''' </summary>
 	Dim logfilename As String = appdata & "\ssc.log"
 	''' <summary>
-	''' Integer stops at 2,147,483,647, so a byte count kept here must stay under about 2 GiB or
-	''' Visual Basic raises an OverflowException.
+	''' The byte count of what analysis listed; a Long, so totals past 2 GiB fit.
 	''' </summary>
-	Friend filesize As Integer
+	Friend filesize As Long
 	Friend datadir As String
 	Friend allusersappdata As String
 	Friend devicenames As Array

@@ -549,7 +549,7 @@ outer:
                 .cbSize = Len(info)
             End With
             result2 = SHQueryRecycleBinA(homedrive, info)
-            filesize = filesize + info.i64Size.LowPart
+            filesize = filesize + info.i64Size.HighPart * 4294967296L + (info.i64Size.LowPart And &HFFFFFFFFL)
         End If
         ProgressBar1.Increment(1)
 
@@ -573,8 +573,8 @@ outer:
     End Sub
 
     Private Sub CleanButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CleanButton.Click
-        Dim temp As Integer
-        Dim bytescleaned As Integer
+        Dim temp As Long
+        Dim bytescleaned As Long
         regana = False
         ' Clean works only on a list built by a finished analysis. Cancelling analysis leaves
         ' analized False.
@@ -656,7 +656,7 @@ outer:
                         f = My.Computer.FileSystem.GetFileInfo(item)
                         ' The length is read before the delete, because the file no longer exists
                         ' afterwards.
-                        Dim filelen As Integer = f.Length
+                        Dim filelen As Long = f.Length
                         My.Computer.FileSystem.DeleteFile(item)
                         bytescleaned += filelen
                     Catch ex As System.IO.FileNotFoundException

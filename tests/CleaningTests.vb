@@ -2,19 +2,23 @@ Public Class CleaningTests
     Private Shared ReadOnly windir As String = Environment.GetEnvironmentVariable("windir")
     Private Shared ReadOnly temp As String = Environment.GetEnvironmentVariable("TEMP")
     Private Const SessionManager As String = "SYSTEM\CurrentControlSet\Control\Session Manager"
+    Private Const GiB As Long = 1L << 30
 
     ''' <summary>Empties the folders the checked categories read and lays junk in them; returns what analysis must list.</summary>
     Private Shared Function LayJunk() As List(Of String)
-        For Each folder In {temp, windir & "\Temp", windir & "\Prefetch", windir & "\Installer", windir & "\Debug", windir & "\security", PathOf("RECYCLER")}
+        For Each folder In {temp, windir & "\Temp", windir & "\Prefetch", windir & "\Installer", windir & "\Debug", windir & "\security", PathOf("RECYCLER"), PathOf("System Volume Information")}
             If Directory.Exists(folder) Then Directory.Delete(folder, True)
             Directory.CreateDirectory(folder)
         Next
         Dim junk As New List(Of String) From {
             MakeFileAt(temp & "\u1.tmp"), MakeFileAt(temp & "\sub\u2.tmp"), temp & "\sub",
-            MakeFileAt(windir & "\Temp\w1.tmp"),
+            MakeFileAt(windir & "\Temp\w1.tmp", 3 * GiB),
             MakeFileAt(windir & "\Prefetch\OLD.pf"),
             MakeFileAt(windir & "\Installer\{bbb}\b.ico"), windir & "\Installer\{bbb}", MakeFileAt(windir & "\Installer\old.msi"),
-            MakeFileAt(windir & "\setupapi.log"), MakeFileAt(windir & "\Debug\netsetuplog.txt"), MakeFileAt(windir & "\security\logs\x.log")}
+            MakeFileAt(windir & "\setupapi.log"), MakeFileAt(windir & "\Debug\netsetuplog.txt"), MakeFileAt(windir & "\security\logs\x.log"),
+            MakeFile("System Volume Information\_restore{G}\RP9\A1.exe"), PathOf("System Volume Information\_restore{G}\RP9")}
+        ' The newest restore point stays.
+        MakeFile("System Volume Information\_restore{G}\RP10\A2.exe")
         IO.File.SetLastWriteTime(windir & "\Prefetch\OLD.pf", Now.AddDays(-5))
         MakeFileAt(windir & "\Prefetch\NEW.pf")
         MakeFileAt(windir & "\Prefetch\Layout.ini")
@@ -23,14 +27,14 @@ Public Class CleaningTests
         Registry.ClassesRoot.CreateSubKey("Installer\Products\px").SetValue("ProductIcon", Path.Combine(windir & "\Installer", "{aaa}") & "\icon.ico")
         Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Installer\UserData\S-1-5-18\Products\px\InstallProperties").SetValue("LocalPackage", Path.Combine(windir & "\Installer", "kept.msi"))
         MakeFileAt(windir & "\Installer\kept.msi")
-        MakeFile("RECYCLER\S-1-5-21\Dc1.txt", 2048)
-        MakeFile("hiberfil.sys", 4096)
+        MakeFile("RECYCLER\S-1-5-21\Dc1.txt", 5 * GiB)
+        MakeFile("hiberfil.sys", 3 * GiB)
         Return junk
     End Function
 
     Private Shared Sub CheckCategories(ByVal f As Form1)
         f.NoneSelectedToolStripMenuItem.PerformClick()
-        For Each box In {f.UserTempchk, f.WinTempchk, f.PrefetchCheck, f.logCheckBox, f.reginstallerCheckBox, f.recycleCheckBox, f.HibCheckBox}
+        For Each box In {f.UserTempchk, f.WinTempchk, f.PrefetchCheck, f.logCheckBox, f.reginstallerCheckBox, f.recycleCheckBox, f.HibCheckBox, f.RPCheckBox}
             box.Checked = True
         Next
     End Sub
@@ -74,8 +78,8 @@ Public Class CleaningTests
                        f.analyzeButton.PerformClick()
                        Assert.Equal(Normal(junk), Normal(f.ListBox1.Items))
                        Assert.Equal(junk.Count, f.ListBox1.CheckedItems.Count)
-                       ' Nine files of 1 KB, the recycle bin's 2 KB and hiberfil.sys's 4 KB.
-                       Assert.Equal("Total size to clean: 15 KB", f.Label2.Text)
+                       ' Nine files of 1 KB, w1.tmp's 3 GiB, the recycle bin's 5 GiB and hiberfil.sys's 3 GiB.
+                       Assert.Equal("Total size to clean: 11,534,345 KB", f.Label2.Text)
                        Assert.Equal("Finished!", f.Label16.Text)
                    End Sub)
     End Sub
@@ -113,7 +117,7 @@ Public Class CleaningTests
                            f.analyzeButton.PerformClick()
                            f.ListBox1.SetItemChecked(Normal(f.ListBox1.Items).IndexOf(kept.Replace("\", "/")), False)
                            f.CleanButton.PerformClick()
-                           Assert.Equal({locked.Replace("\", "/"), "", "<<< 11 KB cleaned >>>", "<<< 1 KB will be cleaned on next boot >>>"},
+                           Assert.Equal({locked.Replace("\", "/"), "", "<<< 3145736 KB cleaned >>>", "<<< 3145728 KB will be cleaned on next boot >>>"},
                                         f.ListBox1.Items.Cast(Of String)().Select(Function(i) i.Replace("\", "/")))
                        End Sub)
         Finally

@@ -8,13 +8,16 @@ Friend Module StandIn
     End Function
 
     ''' <summary>Creates a file of the given size (and its folders) under the stand-in drive and returns its path.</summary>
-    Friend Function MakeFile(ByVal relative As String, Optional ByVal size As Integer = 1024) As String
+    Friend Function MakeFile(ByVal relative As String, Optional ByVal size As Long = 1024) As String
         Return MakeFileAt(PathOf(relative), size)
     End Function
 
-    Friend Function MakeFileAt(ByVal file As String, Optional ByVal size As Integer = 1024) As String
+    ''' <summary>Files are sparse, so a size of many GiB takes no room.</summary>
+    Friend Function MakeFileAt(ByVal file As String, Optional ByVal size As Long = 1024) As String
         Directory.CreateDirectory(Path.GetDirectoryName(file.Replace("\", "/")))
-        IO.File.WriteAllBytes(file, New Byte(size - 1) {})
+        Using stream = IO.File.Create(file)
+            stream.SetLength(size)
+        End Using
         Return file
     End Function
 End Module
