@@ -167,16 +167,17 @@ Public Module analyze
                             ' A full path always starts with the drive, so a found "RP" is never
                             ' at position 0 and this test only means "RP" occurs somewhere.
                             keywordpos = foundSubDir.IndexOf("RP")
-                            ' Paths are compared as text, so the kept point is the greatest path
-                            ' across all _restore folders; "RP9" ranks above "RP10".
-                            If keywordpos > 0 AndAlso datetimeScan < foundSubDir Then
+                            ' Points are compared by the number after the last "RP", so the kept
+                            ' point is the newest across all _restore folders; "RP10" ranks above "RP9".
+                            If keywordpos > 0 AndAlso Val(Mid(foundSubDir, foundSubDir.LastIndexOf("RP") + 3)) > Val(Mid(datetimeScan, datetimeScan.LastIndexOf("RP") + 3)) Then
                                 datetimeScan = foundSubDir
                             End If
                         Next
                     End If
                 Next
-            Catch errdata As UnauthorizedAccessException
+            Catch errdata As Exception
                 Form1.logfile.WriteLine(errdata.Message)
+                remuserfromowners(PathSysRestore)
                 Exit Sub
             End Try
 
@@ -190,7 +191,7 @@ Public Module analyze
                         recursiveGetFiles(foundDir, "RP", datetimeScan)
                     End If
                 Next
-            Catch errdata As UnauthorizedAccessException
+            Catch errdata As Exception
                 Form1.logfile.WriteLine(errdata.Message)
             End Try
             remuserfromowners(PathSysRestore)
@@ -251,7 +252,7 @@ Public Module analyze
 		Dim windir As String = Environment.GetEnvironmentVariable("windir")
 		Dim SP1XPUstandardDir As String = windir & "\$xpsp1hfm$"
 		Dim XPHTfrozenfiles As String = "$NtUninstallKB"
-		Dim QCleanPattern As String = "$NtUnistallQ"
+		Dim QCleanPattern As String = "$NtUninstallQ"
 
 		recursiveGetFiles(SP1XPUstandardDir, XPHTfrozenfiles)
 		recursiveGetFiles(SP1XPUstandardDir, QCleanPattern)
