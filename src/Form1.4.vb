@@ -118,7 +118,13 @@ Partial Public Class Form1
             Dim regdata As String()
             filetorem = OpenFileDialog1.FileName
             setkey = My.Computer.Registry.LocalMachine
-            regkey = setkey.OpenSubKey("SYSTEM\CurrentControlSet\Control\Session Manager", True)
+            ' Without admin rights the key can't be opened for writing.
+            Try
+                regkey = setkey.OpenSubKey("SYSTEM\CurrentControlSet\Control\Session Manager", True)
+            Catch ex As Exception
+                MsgBox("Failed to set registry value!", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End Try
             regdata = regkey.GetValue("PendingFileRenameOperations")
             ' With no existing value, a fresh two-entry list is written. Otherwise the pair is
             ' appended so earlier scheduled operations survive.

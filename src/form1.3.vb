@@ -705,43 +705,48 @@ outer:
 
                 ' Declining sets temp back to 0, so the summary then reports 0 KB pending.
                 If result = DialogResult.Yes Then
+                    ' Without admin rights the key can't be opened for writing.
+                    Try
+                        Dim reg As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\Session Manager", True)
+                        ' The value is Nothing when no operations are pending. In that case a fresh
+                        ' array is written instead of extending the old one.
+                        Dim saveFS As String() = reg.GetValue("PendingFileRenameOperations")
+                        If saveFS Is Nothing Then
+                            ' Two slots per file, so 3 files give 6 entries, indices 0 to 5.
+                            Dim lFS(((filessmb * 2) - 1)) As String
+                            Dim i As Integer = 0
+                            For Each value As String In results
+                                ' Each entry is a pair: the source path in NT form ("\??\" prefix),
+                                ' then an empty destination. An empty destination makes the Session
+                                ' Manager delete the file at boot instead of renaming it.
+                                lFS(i) = "\??\" + value
+                                lFS(i + 1) = ""
+                                i += 2
+                            Next
+                            reg.SetValue("PendingFileRenameOperations", lFS, Microsoft.Win32.RegistryValueKind.MultiString)
+                        Else
+                            ' Existing pending operations are kept. The new pairs are appended after
+                            ' them, starting at index baseLength.
+                            Dim baseLength = saveFS.Length
 
-                    Dim reg As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\Session Manager", True)
-                    ' The value is Nothing when no operations are pending. In that case a fresh
-                    ' array is written instead of extending the old one.
-                    Dim saveFS As String() = reg.GetValue("PendingFileRenameOperations")
-                    If saveFS Is Nothing Then
-                        ' Two slots per file, so 3 files give 6 entries, indices 0 to 5.
-                        Dim lFS(((filessmb * 2) - 1)) As String
-                        Dim i As Integer = 0
-                        For Each value As String In results
-                            ' Each entry is a pair: the source path in NT form ("\??\" prefix),
-                            ' then an empty destination. An empty destination makes the Session
-                            ' Manager delete the file at boot instead of renaming it.
-                            lFS(i) = "\??\" + value
-                            lFS(i + 1) = ""
-                            i += 2
-                        Next
-                        reg.SetValue("PendingFileRenameOperations", lFS, Microsoft.Win32.RegistryValueKind.MultiString)
-                    Else
-                        ' Existing pending operations are kept. The new pairs are appended after
-                        ' them, starting at index baseLength.
-                        Dim baseLength = saveFS.Length
+                            Array.Resize(saveFS, baseLength + filessmb * 2)
 
-                        Array.Resize(saveFS, baseLength + filessmb * 2)
+                            Dim i As Integer = 0
+                            For Each value As String In results
+                                saveFS(baseLength + i) = "\??\" + value
+                                saveFS(baseLength + i + 1) = ""
+                                i += 2
+                            Next
 
-                        Dim i As Integer = 0
-                        For Each value As String In results
-                            saveFS(baseLength + i) = "\??\" + value
-                            saveFS(baseLength + i + 1) = ""
-                            i += 2
-                        Next
-
-                        reg.SetValue("PendingFileRenameOperations", saveFS, Microsoft.Win32.RegistryValueKind.MultiString)
-                    End If
+                            reg.SetValue("PendingFileRenameOperations", saveFS, Microsoft.Win32.RegistryValueKind.MultiString)
+                        End If
 
 
-                    MsgBox("Please close application and reboot, files will be deleted on next boot!")
+                        MsgBox("Please close application and reboot, files will be deleted on next boot!")
+                    Catch ex As Exception
+                        MsgBox("Failed to set registry value!", MsgBoxStyle.Exclamation)
+                        temp = 0
+                    End Try
                 Else : temp = 0
                 End If
             End If
