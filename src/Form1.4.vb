@@ -82,8 +82,7 @@ Partial Public Class Form1
             Try
                 My.Computer.FileSystem.DeleteDirectory(windir & "\system32\wbem\Repository", Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.DeleteAllContents)
             Catch ex As Exception
-                Process.Start("net", "start winmgmt")
-                Exit Sub
+                MsgBox("Failed to delete the repository!", MsgBoxStyle.Exclamation)
             End Try
             eproc = Process.Start("net", "start winmgmt")
             eproc.WaitForExit()
@@ -104,6 +103,7 @@ Partial Public Class Form1
             security_center.SetValue("UpdatesDisableNotify", CInt(0))
             security_center.SetValue("AntiVirusOverride", CInt(0))
             security_center.SetValue("FirewallOverride", CInt(0))
+            security_center.Close()
         Catch ex As Exception
             MsgBox("Failed ro reset registry values!", MsgBoxStyle.Exclamation)
         End Try
@@ -147,6 +147,7 @@ Partial Public Class Form1
                 regdata(elcount + 1) = ""
                 regkey.SetValue("PendingFileRenameOperations", regdata, Microsoft.Win32.RegistryValueKind.MultiString)
             End If
+            regkey.Close()
         End If
     End Sub
 
@@ -429,6 +430,7 @@ Partial Public Class Form1
         devicenames = Array.CreateInstance(System.Type.GetType("System.String"), 0)
         Dim mdregkey As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SYSTEM\MountedDevices")
         Dim mdval As String() = mdregkey.GetValueNames
+        mdregkey.Close()
         Dim arrpos As Integer = 0
         For Each devtry As String In mdval
             ' Only drive-letter mappings are kept, with the prefix stripped. For example,
@@ -516,9 +518,9 @@ Partial Public Class Form1
         Dim tmplayoutfile As String = windir & "\PREFETCH\Layout_new.ini"
         Dim layoutfile As String = windir & "\PREFETCH\Layout.ini"
 
-        Dim strm As StreamReader
-        Dim nwstrm As StreamWriter
-        Dim erlogfl As StreamWriter
+        Dim strm As StreamReader = Nothing
+        Dim nwstrm As StreamWriter = Nothing
+        Dim erlogfl As StreamWriter = Nothing
         Dim cline As String
 
         If My.Computer.FileSystem.FileExists(layoutfile) Then
@@ -579,6 +581,9 @@ Partial Public Class Form1
                 My.Computer.FileSystem.DeleteFile(layoutfile)
                 My.Computer.FileSystem.RenameFile(tmplayoutfile, "Layout.ini")
             Catch ex As Exception
+                If strm IsNot Nothing Then strm.Close()
+                If nwstrm IsNot Nothing Then nwstrm.Close()
+                If erlogfl IsNot Nothing Then erlogfl.Close()
                 MsgBox("Error Layout.ini cleaner!")
             End Try
         End If

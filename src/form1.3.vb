@@ -355,6 +355,7 @@ Partial Public Class Form1
                     reg = regKey.OpenSubKey(s, True)
                     ProductIcon = reg.GetValue("ProductIcon")
                     ProductTransform = reg.GetValue("Transforms")
+                    reg.Close()
                     If ProductIcon IsNot Nothing Then
                         If ProductIcon.StartsWith(d, StringComparison.CurrentCultureIgnoreCase) Then
                             found = True
@@ -368,6 +369,7 @@ Partial Public Class Form1
                         End If
                     End If
                 Next
+                regKey.Close()
                 If Not found Then
                     analyze.recursiveGetFiles(d)
                     ' The directory is added as one checked item, so Clean deletes the whole tree

@@ -13,6 +13,7 @@ Module optimize
             ' A missing key makes OpenSubKey return Nothing, so this line throws and the check
             ' reports False instead of failing.
             Dim var As Integer = CInt(regLimitRestore.GetValue("DiskPercent"))
+            regLimitRestore.Close()
             ' Only exactly 6 counts as limited, so this must stay equal to the value LimitRestore
             ' writes.
             If var = 6 Then
@@ -31,11 +32,12 @@ Module optimize
         Try
             Dim regLimitRestore As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\SystemRestore", True)
 
-            ' Any failure here, such as a missing key or no write access, is ignored and no
-            ' message is shown, unlike the other setters.
+            ' Any failure here, such as a missing key or no write access, is reported like the
+            ' other setters do.
             regLimitRestore.SetValue("DiskPercent", 6)
+            regLimitRestore.Close()
         Catch ex As Exception
-
+            MsgBox("Failed to set registry value!", MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -50,6 +52,7 @@ Module optimize
             ' A missing value reads as False, any nonzero number as True, and a value that cannot
             ' be converted throws and is caught, which also gives False.
             enabled = regLayout.GetValue("EnableAutoLayout")
+            regLayout.Close()
 
         Catch ex As Exception
 
@@ -69,9 +72,11 @@ Module optimize
         Try
             regLayout = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\OptimalLayout", True)
             regLayout.SetValue("EnableAutoLayout", 1, RegistryValueKind.DWord)
+            regLayout.Close()
             regLayout = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\OptimalLayout", True)
             ' With windir set to C:\Windows, this stores C:\Windows\Prefetch\Layout.ini.
             regLayout.SetValue("LayoutFilePath", winDir & "\Prefetch\Layout.ini", RegistryValueKind.String)
+            regLayout.Close()
 
         Catch ex As Exception
             MsgBox("Failed to set registry values!", MsgBoxStyle.Exclamation)
@@ -91,6 +96,7 @@ Module optimize
             If regCPU.GetValue("CPUPriority") = 1 Then
                 enabled = True
             End If
+            regCPU.Close()
         Catch ex As Exception
         End Try
         Return enabled
@@ -104,6 +110,7 @@ Module optimize
             ' An Integer argument is stored as a DWORD, which is the type the check functions
             ' compare against 1.
             regCPU.SetValue("CPUPriority", 1)
+            regCPU.Close()
         Catch ex As Exception
             MsgBox("Failed to set registry value!", MsgBoxStyle.Exclamation)
         End Try
@@ -118,6 +125,7 @@ Module optimize
             If regFAST.GetValue("FastDRAM") = 1 Then
                 enabled = True
             End If
+            regFAST.Close()
         Catch ex As Exception
         End Try
         Return enabled
@@ -129,6 +137,7 @@ Module optimize
             Dim regFAST As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\VxD\BIOS", True)
 
             regFAST.SetValue("FastDRAM", 1)
+            regFAST.Close()
 
         Catch ex As Exception
             MsgBox("Failed to set registry value!", MsgBoxStyle.Exclamation)
@@ -144,6 +153,7 @@ Module optimize
             If regCONCUR.GetValue("PCIConcur") = 1 Then
                 enabled = True
             End If
+            regCONCUR.Close()
         Catch ex As Exception
         End Try
         Return enabled
@@ -155,6 +165,7 @@ Module optimize
             Dim regCONCUR As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\VxD\BIOS", True)
 
             regCONCUR.SetValue("PCIConcur", 1)
+            regCONCUR.Close()
         Catch ex As Exception
             MsgBox("Failed to set registry value!", MsgBoxStyle.Exclamation)
         End Try
@@ -169,6 +180,7 @@ Module optimize
             If regCONCUR.GetValue("AGPConcur") = 1 Then
                 enabled = True
             End If
+            regCONCUR.Close()
         Catch ex As Exception
         End Try
         Return enabled
@@ -180,6 +192,7 @@ Module optimize
             Dim regCONCUR As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\VxD\BIOS", True)
 
             regCONCUR.SetValue("AGPConcur", 1)
+            regCONCUR.Close()
         Catch ex As Exception
             MsgBox("Failed to set registry value!", MsgBoxStyle.Exclamation)
         End Try

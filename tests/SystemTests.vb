@@ -11,7 +11,10 @@ Public Class SystemTests
                             d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                         End Sub
         RunProgram(Sub(f) f.Button8.PerformClick())
-        Assert.Equal({"\??\C:\old.tmp", "", "\??\" & chosen, ""}, pending.GetValue("PendingFileRenameOperations"))
+        ' Once the program closes a key, Mono's other handles to it read nothing, so it is opened anew;
+        ' Mono reads the saved empty strings back as Nothing.
+        pending = Registry.LocalMachine.OpenSubKey(SessionManager)
+        Assert.Equal({"\??\C:\old.tmp", "", "\??\" & chosen, ""}, CType(pending.GetValue("PendingFileRenameOperations"), String()).Select(Function(v) If(v, "")))
     End Sub
 
     <Fact>
@@ -33,6 +36,8 @@ Public Class SystemTests
                        f.Button10.PerformClick()
                    End Sub)
         Assert.Equal("Tweaks applied, please reboot!", Messages.Last())
+        layout = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\OptimalLayout")
+        restore = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\SystemRestore")
         Assert.Equal(1, layout.GetValue("EnableAutoLayout"))
         Assert.Equal(Environment.GetEnvironmentVariable("windir") & "\Prefetch\Layout.ini", layout.GetValue("LayoutFilePath"))
         Assert.Equal(6, restore.GetValue("DiskPercent"))
