@@ -29,7 +29,7 @@ Partial Public Class Form1
         Cursor.Current = Cursors.WaitCursor
         Application.DoEvents()
 
-        Dim result As DialogResult = CType(MsgBox("Please close all running applications before proceeding with analysis!", MsgBoxStyle.OkCancel), DialogResult)
+        Dim result As DialogResult = MsgBox("Please close all running applications before proceeding with analysis!", MsgBoxStyle.OkCancel)
         If result = DialogResult.Cancel Then
             ListBox1.Items.Clear()
             analized = False
@@ -545,12 +545,11 @@ outer:
             Application.DoEvents()
             System.Threading.Thread.Sleep(300)
             Dim info As SHQUERYRBINFO
-            Dim result2 As Integer
             With info
                 ' SHQueryRecycleBin needs cbSize filled in before the call.
                 .cbSize = Len(info)
             End With
-            result2 = SHQueryRecycleBinA(homedrive, info)
+            SHQueryRecycleBinA(homedrive, info)
             filesize = filesize + info.i64Size.HighPart * 4294967296L + (info.i64Size.LowPart And &HFFFFFFFFL)
         End If
         ProgressBar1.Increment(1)
@@ -604,9 +603,9 @@ outer:
                 Label16.Text = "Cleaning recycle..."
                 Application.DoEvents()
                 System.Threading.Thread.Sleep(300)
-                ' The flag 1 is SHERB_NOCONFIRMATION, so the bin is emptied without a shell
-                ' prompt. The icon update makes the desktop show the empty bin.
-                SHEmptyRecycleBinA(Me.Handle, homedrive, 1)
+                ' SHERB_NOCONFIRMATION empties the bin without a shell prompt. The icon update
+                ' makes the desktop show the empty bin.
+                SHEmptyRecycleBinA(Me.Handle, homedrive, SHERB_NOCONFIRMATION)
                 SHUpdateRecycleBinIcon()
             End If
             ProgressBar1.Increment(1)
@@ -666,14 +665,14 @@ outer:
                     Catch ex As System.IO.IOException
                         'directly delete on next boot
                         Array.Resize(results, filessmb + 1)
-                        results(filessmb) = (item)
+                        results(filessmb) = item
                         filessmb += 1
                     Catch ex As Security.SecurityException
 
                     Catch ex As UnauthorizedAccessException
                         'directly delete on next boot
                         Array.Resize(results, filessmb + 1)
-                        results(filessmb) = (item)
+                        results(filessmb) = item
                         filessmb += 1
                     End Try
 

@@ -56,9 +56,8 @@ Partial Public Class Form1
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Try
-            Dim eproc As New Process()
             ' The full path under windir is used instead of relying on the search path.
-            eproc = Process.Start(windir & "\System32\defrag.exe", "c: -b")
+            Dim eproc As Process = Process.Start(windir & "\System32\defrag.exe", "c: -b")
             eproc.WaitForExit()
         Catch ex As Exception
             MsgBox("Enable to execute command!", MsgBoxStyle.Exclamation)
@@ -96,13 +95,13 @@ Partial Public Class Form1
         ' repository was left in place.
         Try
             ' A missing key yields Nothing, so SetValue throws and the catch reports the failure.
-            ' CInt stores each value as a DWORD.
+            ' An Integer is stored as a DWORD.
             Dim security_center As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Security Center", True)
-            security_center.SetValue("AntiVirusDisableNotify", CInt(0))
-            security_center.SetValue("FirewallDisableNotify", CInt(0))
-            security_center.SetValue("UpdatesDisableNotify", CInt(0))
-            security_center.SetValue("AntiVirusOverride", CInt(0))
-            security_center.SetValue("FirewallOverride", CInt(0))
+            security_center.SetValue("AntiVirusDisableNotify", 0)
+            security_center.SetValue("FirewallDisableNotify", 0)
+            security_center.SetValue("UpdatesDisableNotify", 0)
+            security_center.SetValue("AntiVirusOverride", 0)
+            security_center.SetValue("FirewallOverride", 0)
             security_center.Close()
         Catch ex As Exception
             MsgBox("Failed ro reset registry values!", MsgBoxStyle.Exclamation)

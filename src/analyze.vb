@@ -15,8 +15,7 @@ Public Module analyze
 	''' </summary>
 	Public Sub atisupport()
 
-		Dim atidir As Object
-		atidir = "C:\ATI"
+		Dim atidir As String = "C:\ATI"
 		' The folder's contents are listed before the folder itself, matching the children-first
 		' order recursiveGetFiles uses.
 		recursiveGetFiles(atidir)
