@@ -394,19 +394,19 @@ Partial Public Class Form1
             subkeys2 = regKey2.GetSubKeyNames()
             For Each f In files
                 For Each s2 In subkeys2
-                    Dim regview As RegistryKey
-                    Dim caching As RegistryKey
-                    Dim regview2() As String
-                    regview = regKey2.OpenSubKey(s2)
-                    caching = regview.OpenSubKey("Products")
+                    Dim userkey As RegistryKey
+                    Dim products As RegistryKey
+                    Dim productnames() As String
+                    userkey = regKey2.OpenSubKey(s2)
+                    products = userkey.OpenSubKey("Products")
                     Try
-                        regview2 = caching.GetSubKeyNames()
-                        For Each s3 In regview2
-                            Dim val As RegistryKey = caching.OpenSubKey(s3 & "\InstallProperties")
-                            If val IsNot Nothing Then
+                        productnames = products.GetSubKeyNames()
+                        For Each s3 In productnames
+                            Dim properties As RegistryKey = products.OpenSubKey(s3 & "\InstallProperties")
+                            If properties IsNot Nothing Then
                                 ' The comparison ignores case, so the same path with different
                                 ' casing still counts as registered.
-                                If String.Compare(val.GetValue("LocalPackage"), f, True) = 0 Then
+                                If String.Compare(properties.GetValue("LocalPackage"), f, True) = 0 Then
                                     found = True
                                     ' Once found is True it stays True until this file's check
                                     ' ends, so later user keys cannot clear it. The Patches scan
@@ -416,26 +416,26 @@ Partial Public Class Form1
                             End If
                         Next
                     Catch ex As NullReferenceException
-                        logfile.WriteLine("Products subkey not found in " & regview.ToString)
+                        logfile.WriteLine("Products subkey not found in " & userkey.ToString)
                     End Try
 inner:
                     If Not found Then
                         Dim patches As RegistryKey
-                        Dim regview5() As String
-                        patches = regview.OpenSubKey("Patches")
+                        Dim patchnames() As String
+                        patches = userkey.OpenSubKey("Patches")
                         Dim sd As String
                         Try
-                            regview5 = patches.GetSubKeyNames()
-                            For Each sd In regview5
-                                Dim regview6 As RegistryKey
-                                regview6 = patches.OpenSubKey(sd)
-                                If String.Compare(regview6.GetValue("LocalPackage"), f, True) = 0 Then
+                            patchnames = patches.GetSubKeyNames()
+                            For Each sd In patchnames
+                                Dim patch As RegistryKey
+                                patch = patches.OpenSubKey(sd)
+                                If String.Compare(patch.GetValue("LocalPackage"), f, True) = 0 Then
                                     found = True
                                     GoTo outer
                                 End If
                             Next
                         Catch ex As NullReferenceException
-                            logfile.WriteLine("patches subkey not found in " & regview.ToString)
+                            logfile.WriteLine("patches subkey not found in " & userkey.ToString)
                             logfile.WriteLine(" searching for " & f)
                         End Try
 
@@ -488,41 +488,41 @@ outer:
             Application.DoEvents()
             System.Threading.Thread.Sleep(300)
             Try
-                Dim reader As ReadOnlyCollection(Of String)
+                Dim foundfiles As ReadOnlyCollection(Of String)
                 ' GetFiles returns the full collection only after walking every subdirectory. An
                 ' access error anywhere means nothing is added for that pattern, and the next
                 ' pattern is still tried.
-                reader = My.Computer.FileSystem.GetFiles(windir, FileIO.SearchOption.SearchAllSubDirectories, "*.log")
-                For Each line As String In reader
+                foundfiles = My.Computer.FileSystem.GetFiles(windir, FileIO.SearchOption.SearchAllSubDirectories, "*.log")
+                For Each foundfile As String In foundfiles
                     ' Paths containing "\config\" are never listed. ToLower makes the test
                     ' case-insensitive.
-                    If Not line.ToLower.Contains("\config\") Then
-                        Dim filex As FileInfo = My.Computer.FileSystem.GetFileInfo(line)
+                    If Not foundfile.ToLower.Contains("\config\") Then
+                        Dim filex As FileInfo = My.Computer.FileSystem.GetFileInfo(foundfile)
                         filesize = filesize + filex.Length
-                        ListBox1.Items.Add(line, True)
+                        ListBox1.Items.Add(foundfile, True)
                     End If
                 Next
             Catch ex As UnauthorizedAccessException
                 logfile.WriteLine(ex.Message)
             End Try
             Try
-                Dim reader As ReadOnlyCollection(Of String)
-                reader = My.Computer.FileSystem.GetFiles(windir, FileIO.SearchOption.SearchAllSubDirectories, "*log.txt")
-                For Each line As String In reader
-                    Dim filex As FileInfo = My.Computer.FileSystem.GetFileInfo(line)
+                Dim foundfiles As ReadOnlyCollection(Of String)
+                foundfiles = My.Computer.FileSystem.GetFiles(windir, FileIO.SearchOption.SearchAllSubDirectories, "*log.txt")
+                For Each foundfile As String In foundfiles
+                    Dim filex As FileInfo = My.Computer.FileSystem.GetFileInfo(foundfile)
                     filesize = filesize + filex.Length
-                    ListBox1.Items.Add(line, True)
+                    ListBox1.Items.Add(foundfile, True)
                 Next
             Catch ex As UnauthorizedAccessException
                 logfile.WriteLine(ex.Message)
             End Try
             Try
-                Dim reader As ReadOnlyCollection(Of String)
-                reader = My.Computer.FileSystem.GetFiles(windir, FileIO.SearchOption.SearchAllSubDirectories, "*log_*.txt")
-                For Each line As String In reader
-                    Dim filex As FileInfo = My.Computer.FileSystem.GetFileInfo(line)
+                Dim foundfiles As ReadOnlyCollection(Of String)
+                foundfiles = My.Computer.FileSystem.GetFiles(windir, FileIO.SearchOption.SearchAllSubDirectories, "*log_*.txt")
+                For Each foundfile As String In foundfiles
+                    Dim filex As FileInfo = My.Computer.FileSystem.GetFileInfo(foundfile)
                     filesize = filesize + filex.Length
-                    ListBox1.Items.Add(line, True)
+                    ListBox1.Items.Add(foundfile, True)
                 Next
             Catch ex As UnauthorizedAccessException
                 logfile.WriteLine(ex.Message)
@@ -574,7 +574,7 @@ outer:
     End Sub
 
     Private Sub CleanButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CleanButton.Click
-        Dim temp As Long
+        Dim bytesnextboot As Long
         Dim bytescleaned As Long
         regana = False
         ' Clean works only on a list built by a finished analysis. Cancelling analysis leaves
@@ -582,8 +582,8 @@ outer:
         If Not analized Then
             MsgBox("Please analyze first!", MsgBoxStyle.Exclamation)
         Else
-            Dim filessmb As Integer = 0
-            temp = 0
+            Dim filesnextboot As Integer = 0
+            bytesnextboot = 0
             Dim results As String() = {}
             bytescleaned = 0
             ProgressBar1.Value = 0
@@ -664,16 +664,16 @@ outer:
 
                     Catch ex As System.IO.IOException
                         'directly delete on next boot
-                        Array.Resize(results, filessmb + 1)
-                        results(filessmb) = item
-                        filessmb += 1
+                        Array.Resize(results, filesnextboot + 1)
+                        results(filesnextboot) = item
+                        filesnextboot += 1
                     Catch ex As Security.SecurityException
 
                     Catch ex As UnauthorizedAccessException
                         'directly delete on next boot
-                        Array.Resize(results, filessmb + 1)
-                        results(filessmb) = item
-                        filessmb += 1
+                        Array.Resize(results, filesnextboot + 1)
+                        results(filesnextboot) = item
+                        filesnextboot += 1
                     End Try
 
                 End If
@@ -691,20 +691,20 @@ outer:
             ' The list is rebuilt with only the files left behind, so the user sees what still
             ' remains before choosing reboot deletion.
             ListBox1.Items.Clear()
-            If filessmb > 0 Then
+            If filesnextboot > 0 Then
                 For Each value As String In results
                     If My.Computer.FileSystem.FileExists(value) Then
                         Dim f As FileInfo
                         f = My.Computer.FileSystem.GetFileInfo(value)
                         ' Only leftovers that still exist add to the next-boot total.
-                        temp += f.Length
+                        bytesnextboot += f.Length
                     End If
                     ListBox1.Items.Add(value, True)
                 Next
                 ListBox1.Refresh()
                 Dim result As DialogResult = MessageBox.Show("Some files can not be deleted! Would you like to delete them on next boot?", "Confirm delete on next boot", MessageBoxButtons.YesNo)
 
-                ' Declining sets temp back to 0, so the summary then reports 0 KB pending.
+                ' Declining sets bytesnextboot back to 0, so the summary then reports 0 KB pending.
                 If result = DialogResult.Yes Then
                     ' Without admin rights the key can't be opened for writing.
                     Try
@@ -714,7 +714,7 @@ outer:
                         Dim saveFS As String() = reg.GetValue("PendingFileRenameOperations")
                         If saveFS Is Nothing Then
                             ' Two slots per file, so 3 files give 6 entries, indices 0 to 5.
-                            Dim lFS(((filessmb * 2) - 1)) As String
+                            Dim lFS(((filesnextboot * 2) - 1)) As String
                             Dim i As Integer = 0
                             For Each value As String In results
                                 ' Each entry is a pair: the source path in NT form ("\??\" prefix),
@@ -730,7 +730,7 @@ outer:
                             ' them, starting at index baseLength.
                             Dim baseLength = saveFS.Length
 
-                            Array.Resize(saveFS, baseLength + filessmb * 2)
+                            Array.Resize(saveFS, baseLength + filesnextboot * 2)
 
                             Dim i As Integer = 0
                             For Each value As String In results
@@ -746,9 +746,9 @@ outer:
                         MsgBox("Please close application and reboot, files will be deleted on next boot!")
                     Catch ex As Exception
                         MsgBox("Failed to set registry value!", MsgBoxStyle.Exclamation)
-                        temp = 0
+                        bytesnextboot = 0
                     End Try
-                Else : temp = 0
+                Else : bytesnextboot = 0
                 End If
             End If
 
@@ -760,7 +760,7 @@ outer:
         ListBox1.Items.Add("")
         ' Integer division truncates: 1,500 bytes shows as 1 KB.
         ListBox1.Items.Add("<<< " & bytescleaned \ 1024 & " KB cleaned >>>")
-        ListBox1.Items.Add("<<< " & temp \ 1024 & " KB will be cleaned on next boot >>>")
+        ListBox1.Items.Add("<<< " & bytesnextboot \ 1024 & " KB will be cleaned on next boot >>>")
 
         ' Resetting the flag means every clean needs a fresh analysis. The list now holds the
         ' summary lines, not paths.

@@ -496,9 +496,9 @@ Partial Public Class Form1
 
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         If regana Then
-            Dim istorsp As DialogResult
-            istorsp = MsgBox("Registry scan will be performed and all errors will be fixed!", MsgBoxStyle.OkCancel)
-            If istorsp = DialogResult.OK Then
+            Dim result As DialogResult
+            result = MsgBox("Registry scan will be performed and all errors will be fixed!", MsgBoxStyle.OkCancel)
+            If result = DialogResult.OK Then
                 fixreg = True
                 regcleaner.analReg()
             Else

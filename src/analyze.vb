@@ -28,12 +28,12 @@ Public Module analyze
 
 	Public Sub cleanfirefoxcache()
 
-		Dim directoryCurrentList As String = localappdata & "\Mozilla\Firefox\Profiles\"
+		Dim profilesdir As String = localappdata & "\Mozilla\Firefox\Profiles\"
 		Dim directoryList As ReadOnlyCollection(Of String)
 		Dim foundDirectory As String
 
-		If My.Computer.FileSystem.DirectoryExists(directoryCurrentList) Then
-			directoryList = My.Computer.FileSystem.GetDirectories(directoryCurrentList)
+		If My.Computer.FileSystem.DirectoryExists(profilesdir) Then
+			directoryList = My.Computer.FileSystem.GetDirectories(profilesdir)
 			For Each foundDirectory In directoryList
 			   ' Only each profile's Cache subfolder is listed; profiles without one add nothing.
 			   recursiveGetFiles(foundDirectory & "\Cache")
@@ -135,9 +135,9 @@ Public Module analyze
 	Public Sub CleanSoftDist()
 
 		Dim windir As String = Environment.GetEnvironmentVariable("windir")
-		Dim SoftDistproc As String = windir & "\SoftwareDistribution\Download"
+		Dim SoftDistDir As String = windir & "\SoftwareDistribution\Download"
 
-		recursiveGetFiles(SoftDistproc)
+		recursiveGetFiles(SoftDistDir)
 
 	End Sub
 
@@ -232,15 +232,15 @@ Public Module analyze
 
 	Public Sub DeleteDrWatsonLog()
 
-		Dim dwlogdir As String
+		Dim dwlogfile As String
 		Dim dwinfo As FileInfo
 
 		' Only this one file is listed, so its size is added here rather than by a recursive scan.
-		dwlogdir = System.Environment.GetEnvironmentVariable("ALLUSERSPROFILE") & Form1.datadir & "\Microsoft\Dr Watson\drwtsn32.log"
+		dwlogfile = System.Environment.GetEnvironmentVariable("ALLUSERSPROFILE") & Form1.datadir & "\Microsoft\Dr Watson\drwtsn32.log"
 
-		If My.Computer.FileSystem.FileExists(dwlogdir) Then
-			Form1.ListBox1.Items.Add(dwlogdir, True)
-			dwinfo = My.Computer.FileSystem.GetFileInfo(dwlogdir)
+		If My.Computer.FileSystem.FileExists(dwlogfile) Then
+			Form1.ListBox1.Items.Add(dwlogfile, True)
+			dwinfo = My.Computer.FileSystem.GetFileInfo(dwlogfile)
 			Form1.filesize += dwinfo.Length
 		End If
 

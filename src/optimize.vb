@@ -12,11 +12,11 @@ Module optimize
 
             ' A missing key makes OpenSubKey return Nothing, so this line throws and the check
             ' reports False instead of failing.
-            Dim var As Integer = CInt(regLimitRestore.GetValue("DiskPercent"))
+            Dim diskpercent As Integer = CInt(regLimitRestore.GetValue("DiskPercent"))
             regLimitRestore.Close()
             ' Only exactly 6 counts as limited, so this must stay equal to the value LimitRestore
             ' writes.
-            If var = 6 Then
+            If diskpercent = 6 Then
                 enabled = True
             End If
         Catch ex As Exception
