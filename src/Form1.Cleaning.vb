@@ -741,6 +741,7 @@ outer:
 
                             reg.SetValue("PendingFileRenameOperations", saveFS, Microsoft.Win32.RegistryValueKind.MultiString)
                         End If
+                        reg.Close()
 
 
                         MsgBox("Please close application and reboot, files will be deleted on next boot!")

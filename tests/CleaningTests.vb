@@ -130,6 +130,6 @@ Public Class CleaningTests
         Assert.False(IO.File.Exists(PathOf("hiberfil.sys")))
         Assert.Equal({"[OptimalLayoutFile]", "Version=1", keptLine, windir & "\"}, IO.File.ReadAllLines(layout, Text.Encoding.Unicode))
         Assert.Equal(goneLine, IO.File.ReadAllLines(Environment.GetEnvironmentVariable("APPDATA") & "\LayoutIniClean.log").Last())
-        Assert.Equal({"\??\C:\earlier.txt", "", "\??\" & locked.Replace("\", "/"), ""}, pending.GetValue("PendingFileRenameOperations"))
+        Assert.Equal({"\??\C:\earlier.txt", "", "\??\" & locked.Replace("\", "/"), ""}, PendingOperations())
     End Sub
 End Class

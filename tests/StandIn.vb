@@ -20,6 +20,15 @@ Friend Module StandIn
         End Using
         Return file
     End Function
+
+    ''' <summary>
+    ''' The next-boot operations as the program saved them. Once the program closes the key, Mono's other
+    ''' handles to it read nothing, so it is opened anew; Mono reads the saved empty strings back as Nothing.
+    ''' </summary>
+    Friend Function PendingOperations() As IEnumerable(Of String)
+        Dim saved As String() = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\Session Manager").GetValue("PendingFileRenameOperations")
+        Return saved.Select(Function(v) If(v, ""))
+    End Function
 End Module
 
 ''' <summary>The lines the tool stand-ins of stubs/tool.sh (and ProcessIdleTasks) wrote; cleared by Clear.</summary>

@@ -11,10 +11,7 @@ Public Class SystemTests
                             d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                         End Sub
         RunProgram(Sub(f) f.Button8.PerformClick())
-        ' Once the program closes a key, Mono's other handles to it read nothing, so it is opened anew;
-        ' Mono reads the saved empty strings back as Nothing.
-        pending = Registry.LocalMachine.OpenSubKey(SessionManager)
-        Assert.Equal({"\??\C:\old.tmp", "", "\??\" & chosen, ""}, CType(pending.GetValue("PendingFileRenameOperations"), String()).Select(Function(v) If(v, "")))
+        Assert.Equal({"\??\C:\old.tmp", "", "\??\" & chosen, ""}, PendingOperations())
     End Sub
 
     <Fact>
